@@ -6,6 +6,12 @@ Partial Public Class Form1
     Friend WithEvents screen_immediately As System.Windows.Forms.Timer
     Friend WithEvents Label90 As System.Windows.Forms.Label
     Friend WithEvents ComboBox11 As System.Windows.Forms.ComboBox
+    Private Declare Function FindWindowEx Lib "user32" Alias "FindWindowExA" (ByVal hWnd1 As Long, ByVal hWnd2 As Long, ByVal lpsz1 As String, ByVal lpsz2 As String) As Long
+    Private Declare Function ShowWindow Lib "user32" (ByVal hwnd As Long, ByVal nCmdShow As Long) As Long
+    Private Declare Function RegisterHotKey Lib "user32" (ByVal hWnd As IntPtr, ByVal id As Integer, ByVal fsModifiers As Integer, ByVal vk As Integer) As Boolean
+    Private Declare Function UnregisterHotKey Lib "user32" (ByVal hWnd As IntPtr, ByVal id As Integer) As Boolean
+    Private Declare Function LockWorkStation Lib "user32" () As Boolean
+    Public Declare Function SetFileAttributes Lib "kernel32" Alias "SetFileAttributesA" (ByVal lpFileName As String, ByVal dwFileAttributes As Integer) As Integer
     ''' <summary>
     ''' Looks for a top-level window with class "ThunderRT6FormDC" and the given title. lSecH and
     ''' lSecL are never assigned, so the search starts at the desktop with no child to skip. Show
@@ -70,7 +76,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub Form1_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' The hotkey is registered only when enabled. Otherwise id 1 is unregistered, but the
         ' stored key choices are still shown.
         If My.Settings.Enable_HotKey_Y_N = "Y" Then
@@ -308,6 +314,141 @@ Partial Public Class Form1
         End If
     End Sub
 
+    ''' <summary>
+    ''' Writes the settings file that Form1_Load reads back: every entry follows a space, and the
+    ''' time comes last, so the file ends with it in the form "09:30:00 PM".
+    ''' </summary>
+    Public Sub buttons()
+        Dim Settings As String = ""
+        If Screen_Saver_Chk.Checked = True Then Settings &= " " & Label21.Text
+        If CheckBox2.Checked = True Then Settings &= " " & Label42.Text
+        For Each Day As CheckBox In {Sun, Mon, Tue, Wed, Thu, Fri, Sat}
+            If Day.Checked = True Then Settings &= " " & Day.Text
+        Next
+        If RadioButton2.Checked = True Then
+            Settings &= " ShutDown"
+        ElseIf RadioButton3.Checked = True Then
+            Settings &= " Stand By"
+        ElseIf RadioButton4.Checked = True Then
+            Settings &= " Restart"
+        ElseIf RadioButton1.Checked = True Then
+            Settings &= " " & RadioButton1.Text
+        End If
+        If CheckBox1.Checked = True Then Settings &= " " & CheckBox1.Text
+        If Label38.Text = "WeekAuto" Then Settings &= " WeekAuto"
+        If CheckBox3.Checked = True Then Settings &= " " & CheckBox3.Text
+        Settings &= " Time " & Format(DateTimePicker1.Value, "hh:mm:ss tt")
+        Dim FilePath As String = CreateObject("WScript.Shell").SpecialFolders("MyDocuments") & "\Daldeto.dll"
+        ' A hidden file can't be overwritten on Windows, so it is made normal while it is written.
+        SetFileAttributes(FilePath, FileAttributes.Normal)
+        File.WriteAllText(FilePath, Settings)
+        SetFileAttributes(FilePath, FileAttributes.Hidden + FileAttributes.System)
+    End Sub
+
+    Public Sub Cancel_Button()
+        Timer2.Enabled = False
+        CheckBox3.Checked = False
+        Label38.Text = ""
+        Label8.Text = ""
+        Button1.Visible = True
+        Button2.Visible = False
+        GroupBox2.Enabled = True
+        GroupBox3.Enabled = True
+        Call buttons()
+    End Sub
+
+    Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
+        Cancel_Button()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the warning at the armed second, on a checked day for a weekly schedule or on
+    ''' DateTimePicker2's date for a one-off one, which is disarmed once it fires.
+    ''' </summary>
+    Private Sub Timer2_Tick(sender As System.Object, e As System.EventArgs) Handles Timer2.Tick
+        If Format(Now, "hh:mm:ss tt") <> Format(DateTimePicker1.Value, "hh:mm:ss tt") Then Exit Sub
+        If CheckBox1.Checked = True Then
+            If {Sun, Mon, Tue, Wed, Thu, Fri, Sat}(Now.DayOfWeek).Checked = False Then Exit Sub
+        ElseIf DateTimePicker2.Value.Date <> Now.Date Then
+            Exit Sub
+        Else
+            Cancel_Button()
+        End If
+        Form8.Show()
+    End Sub
+
+    Private Sub CheckBox4_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox4.CheckedChanged
+        If CheckBox4.Checked = False Then
+            ComboBox2.Text = ""
+            ComboBox2.Enabled = False
+            My.Settings.AutoLock_Y_N = "N"
+        Else
+            ' The stored minutes come back, so Form1_Load's restore is not overwritten with a default.
+            ComboBox2.Text = If(My.Settings.AutoLock_Time = "", "15", My.Settings.AutoLock_Time)
+            ComboBox2.Enabled = True
+            ' Only one of the two idle actions is active at a time.
+            CheckBox2.Checked = False
+            My.Settings.AutoLock_Y_N = "Y"
+        End If
+        My.Settings.Save()
+    End Sub
+
+    Private Sub ComboBox2_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBox2.SelectedIndexChanged
+        If CheckBox4.Checked = True Then
+            My.Settings.AutoLock_Time = ComboBox2.Text
+            My.Settings.Save()
+        End If
+    End Sub
+
+    Private Sub ComboBox11_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBox11.SelectedIndexChanged
+        My.Settings.Screen_Option = ComboBox11.Text
+        My.Settings.Save()
+    End Sub
+
+    Private Sub screen_immediately_Tick(sender As System.Object, e As System.EventArgs) Handles screen_immediately.Tick
+        Monitor_OFF.OFF()
+        screen_immediately.Enabled = False
+    End Sub
+
+    ''' <summary>
+    ''' Registers hotkey id 1 with the modifier in ComboBox9 and the key in ComboBox10.
+    ''' </summary>
+    Public Sub HotKey_Assign()
+        Dim Modifier As Integer, Key As Keys
+        Select Case ComboBox9.Text
+            Case "Alt" : Modifier = 1
+            Case "Ctrl" : Modifier = 2
+            Case "Shift" : Modifier = 4
+        End Select
+        [Enum].TryParse(ComboBox10.Text, Key)
+        RegisterHotKey(Handle, 1, Modifier, Key)
+        Label87.Text = ComboBox9.Text & " + " & ComboBox10.Text
+    End Sub
+
+    Private Sub CheckBox20_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox20.CheckedChanged
+        If CheckBox20.Checked = True Then
+            ' Form1_Load ticks the box before it restores the key, which it assigns itself.
+            If ComboBox10.Text = "" Then Exit Sub
+            HotKey_Assign()
+            Label84.ForeColor = Color.Lime
+            My.Settings.Enable_HotKey_Y_N = "Y"
+            My.Settings.Hotkey_ComboBox9 = ComboBox9.Text
+            My.Settings.Hotkey_ComboBox10 = ComboBox10.Text
+            My.Settings.Hotkey_Lable87 = Label87.Text
+        Else
+            UnregisterHotKey(Handle, 1)
+            Label84.ForeColor = Color.Khaki
+            My.Settings.Enable_HotKey_Y_N = "N"
+        End If
+        My.Settings.Save()
+    End Sub
+
+    Protected Overrides Sub WndProc(ByRef m As Message)
+        ' WM_HOTKEY for id 1 turns the screen off as the tray item does.
+        If m.Msg = &H312 And m.WParam.ToInt32() = 1 Then TurnToolStripMenuItem_Click(Me, EventArgs.Empty)
+        MyBase.WndProc(m)
+    End Sub
+
     Private Sub RestoreToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles RestoreToolStripMenuItem.Click
         Me.Show()
         WindowState = FormWindowState.Normal
@@ -449,7 +590,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub CheckBox3_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CheckBox3_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox3.CheckedChanged
         If CheckBox3.Checked = True Then
             CheckBox3.ForeColor = Color.Lime
         Else
