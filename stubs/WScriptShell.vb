@@ -11,7 +11,7 @@ Public Class WScriptShell
         SpecialFolders = Environment.GetFolderPath([Enum].Parse(GetType(Environment.SpecialFolder), Name))
         ' Mono has no Startup folder and gives "": "\MPS.lnk" built on that lands in the root
         ' folder under MONO_IOMAP, so the root folder is given for it.
-        If SpecialFolders = "" Then SpecialFolders = "/"
+        If SpecialFolders = "" Then SpecialFolders = "/."
     End Function
 
     Public Function CreateShortcut(ByVal Path As String) As Object
