@@ -471,7 +471,7 @@ Partial Class Form1
         '
         'Timer2
         '
-        Me.Timer2.Interval = 1000
+        Me.Timer2.Interval = 500
         '
         'Automatic_Update
         '
