@@ -56,6 +56,19 @@ Public Class ScheduleTests
     End Sub
 
     <Fact>
+    Sub MonitorOptionsAreReadBackFromTheSettingsFile()
+        Run(Sub()
+                Form1.Screen_Saver_Chk.Checked = True
+                Form1.CheckBox2.Checked = True
+                Form1.ComboBox1.SelectedItem = "1"
+                Click(Form1.Button2)
+                Reload()
+                Assert.True(Form1.Screen_Saver_Chk.Checked And Form1.CheckBox2.Checked)
+                Assert.Equal("1", Form1.ComboBox1.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
     Sub WeeklyScheduleWithNoDayArmsNothing()
         Run(Sub()
                 Form1.CheckBox1.Checked = True

@@ -47,7 +47,10 @@ Friend Module Session
         File.Delete(Path.Combine(Documents, "Daldeto.dll"))
         File.Delete(Path.Combine(Documents, "MPSexp.dll"))
         For Each Page In Directory.GetFiles(Pages) : File.Delete(Page) : Next
-        Settings.Reset()
+        For Each Setting As Configuration.SettingsProperty In Settings.Properties
+            Settings(Setting.Name) = Setting.DefaultValue
+        Next
+        Settings.Save()
         Captions.Clear()
         Dim Fakes = Enumerable.Range(0, Daldetos).Select(Function(I) Process.Start(Path.Combine(Scratch, "Daldeto"), "600")).ToList()
         Dim Saved = dup(2), Log = open(ErrorLog, &H641, &O644)
