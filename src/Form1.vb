@@ -319,29 +319,29 @@ Partial Public Class Form1
     ''' time comes last, so the file ends with it in the form "09:30:00 PM".
     ''' </summary>
     Public Sub buttons()
-        Dim Settings As String = ""
-        If Screen_Saver_Chk.Checked = True Then Settings &= " " & Label21.Text
-        If CheckBox2.Checked = True Then Settings &= " " & Label42.Text
+        Dim Entries As String = ""
+        If Screen_Saver_Chk.Checked = True Then Entries &= " " & Label21.Text
+        If CheckBox2.Checked = True Then Entries &= " " & Label42.Text
         For Each Day As CheckBox In {Sun, Mon, Tue, Wed, Thu, Fri, Sat}
-            If Day.Checked = True Then Settings &= " " & Day.Text
+            If Day.Checked = True Then Entries &= " " & Day.Text
         Next
         If RadioButton2.Checked = True Then
-            Settings &= " ShutDown"
+            Entries &= " ShutDown"
         ElseIf RadioButton3.Checked = True Then
-            Settings &= " Stand By"
+            Entries &= " Stand By"
         ElseIf RadioButton4.Checked = True Then
-            Settings &= " Restart"
+            Entries &= " Restart"
         ElseIf RadioButton1.Checked = True Then
-            Settings &= " " & RadioButton1.Text
+            Entries &= " " & RadioButton1.Text
         End If
-        If CheckBox1.Checked = True Then Settings &= " " & CheckBox1.Text
-        If Label38.Text = "WeekAuto" Then Settings &= " WeekAuto"
-        If CheckBox3.Checked = True Then Settings &= " " & CheckBox3.Text
-        Settings &= " Time " & Format(DateTimePicker1.Value, "hh:mm:ss tt")
+        If CheckBox1.Checked = True Then Entries &= " " & CheckBox1.Text
+        If Label38.Text = "WeekAuto" Then Entries &= " WeekAuto"
+        If CheckBox3.Checked = True Then Entries &= " " & CheckBox3.Text
+        Entries &= " Time " & Format(DateTimePicker1.Value, "hh:mm:ss tt")
         Dim FilePath As String = CreateObject("WScript.Shell").SpecialFolders("MyDocuments") & "\Daldeto.dll"
         ' A hidden file can't be overwritten on Windows, so it is made normal while it is written.
         SetFileAttributes(FilePath, FileAttributes.Normal)
-        File.WriteAllText(FilePath, Settings)
+        File.WriteAllText(FilePath, Entries)
         SetFileAttributes(FilePath, FileAttributes.Hidden + FileAttributes.System)
     End Sub
 
