@@ -463,7 +463,7 @@ Partial Public Class Form1
 
     Private Sub TurnToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles TurnToolStripMenuItem.Click 'TO OPEN SCREEN SAVER
         ' A Screen_Option of 0 starts screen_immediately; any other value opens Form10 instead.
-        If My.Settings.Screen_Option = 0 Then
+        If My.Settings.Screen_Option = "0" Then
             screen_immediately.Enabled = True
         Else
             Form10.Show()

@@ -5,7 +5,7 @@ Public Class Form10
     ''' Cancel closes it and does nothing.
     ''' </summary>
     Private Sub Form10_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Label2.Text = My.Settings.Screen_Option
+        Label2.Text = Val(My.Settings.Screen_Option)
         Timer1.Enabled = True
     End Sub
 

@@ -37,6 +37,7 @@ Module SystemLockstatus
         SSRunning = rtnBool
     End Function
     Public Sub Lockstatus()
+        RemoveHandler SystemEvents.SessionSwitch, AddressOf checkLockUnlock
         AddHandler SystemEvents.SessionSwitch, AddressOf checkLockUnlock
         Dim LIInfo As LASTINPUTINFO
         ' cbSize must hold the structure size, 8 bytes, before the call, or GetLastInputInfo

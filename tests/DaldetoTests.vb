@@ -179,6 +179,11 @@ Public Class MonitorTests
                 Assert.Equal("5", Opened(Of Form10).Label2.Text)
                 Assert.True(Pump(Function() Printed().Contains("monitor off"), 8))
                 Assert.Null(Opened(Of Form10))
+                Settings.Screen_Option = "5Secs"
+                Settings.Save()
+                Reload()
+                Click(Form1.TurnToolStripMenuItem)
+                Assert.Equal("5", Opened(Of Form10).Label2.Text)
             End Sub)
     End Sub
 
