@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports Daldeto
 
-''' <summary>Issue 2: a start goes on only while it is the one Daldeto running.</summary>
+''' <summary>A start goes on only while it is the one Daldeto running.</summary>
 Public Class StartTests
     <Fact>
     Sub OnlyTheFirstStartSetsUp()
@@ -13,7 +13,7 @@ Public Class StartTests
     End Sub
 End Class
 
-''' <summary>Issue 3: schedule, stop and resume.</summary>
+''' <summary>Schedule, stop and resume.</summary>
 Public Class ScheduleTests
     Private Shared Function Days() As CheckBox()
         Return {Form1.Sun, Form1.Mon, Form1.Tue, Form1.Wed, Form1.Thu, Form1.Fri, Form1.Sat}
@@ -128,7 +128,7 @@ Public Class ScheduleTests
     End Sub
 End Class
 
-''' <summary>Issue 4: monitor off and lock.</summary>
+''' <summary>Monitor off and lock.</summary>
 Public Class MonitorTests
     <Fact>
     Sub IdleMinutesTurnTheMonitorOff()
@@ -219,7 +219,7 @@ Public Class MonitorTests
     End Sub
 End Class
 
-''' <summary>Issue 5: pages of the update server, through its stand-in on 127.0.0.1.</summary>
+''' <summary>Pages of the update server, through its stand-in on 127.0.0.1.</summary>
 Public Class ServerTests
     <Fact>
     Sub CheckForUpdatesShowsOnlyAnotherVersion()
@@ -271,7 +271,7 @@ Public Class ServerTests
     End Sub
 End Class
 
-''' <summary>Issue 6: start with Windows and the tray menu.</summary>
+''' <summary>Start with Windows and the tray menu.</summary>
 Public Class TrayTests
     Private ReadOnly Shortcut As String = Environment.GetFolderPath(Environment.SpecialFolder.Startup) & "\MPS.lnk"
 
