@@ -125,10 +125,9 @@ Partial Public Class Form1
         Call CheckIfAppIsAlreadyRunning("Daldeto")
         NotifyIcon1.BalloonTipText = "Daldeto"
         NotifyIcon1.ShowBalloonTip(20000, "Daldeto", "Save Power Save Energy Save The Earth", ToolTipIcon.Info)
-        Dim objFSO As Object, ObjBox As Object, myDocumentsPath As String, FilePath As String, ReadFile As String
-        Dim shortcutapp As String, startingPosition As Integer
+        Dim ObjBox As Object, myDocumentsPath As String, ReadFile As String
+        Dim startingPosition As Integer
         ObjBox = CreateObject("Wscript.Shell")
-        shortcutapp = "MPS.lnk"
         ParentPath = ObjBox.SpecialFolders("MyDocuments")
         myDocumentsPath = ParentPath + "\Daldeto.dll"
         ' The hidden, system-attributed text file in My Documents holds the schedule settings. Dir
@@ -168,7 +167,7 @@ Partial Public Class Form1
             ComboBox1.Text = ""
         End If
         'DAYS
-        Dim casIndex As Integer, ThuIndex As Integer, FriIndex As Integer
+        Dim ThuIndex As Integer, FriIndex As Integer
         Dim SatIndex As Integer, SunIndex As Integer, MonIndex As Integer
         Dim TueIndex As Integer, WedsIndex As Integer
         ' Each day is on when its three-letter name appears anywhere in the file.

@@ -1,4 +1,3 @@
-Imports System.Security.Permissions
 Module Server
 
     ''' <summary>

@@ -23,11 +23,9 @@ Module SystemLockstatus
     End Sub
     Public Function SSRunning() As Boolean
         On Error Resume Next
-        Dim rtn As Long 'returns 1 if successful, 0 otherwise
         Dim rtnBool As Boolean 'returns True If its running
         Dim pv As Long 'holds true(1)/false(0) if screen savers running
-        rtn = SystemParametersInfo(SPI_SCREENSAVERRUNNING, False, pv, 0)
-        rtn = SystemParametersInfo(SPI_SCREENSAVERRUNNING, False, pv, 0)
+        SystemParametersInfo(SPI_SCREENSAVERRUNNING, False, pv, 0)
 
         ' A nonzero pv means the screen saver is running.
         If pv Then
