@@ -68,7 +68,7 @@ Partial Class Form1
         Me.Label90 = New System.Windows.Forms.Label
         Me.ComboBox11 = New System.Windows.Forms.ComboBox
         Me.TabPage4 = New System.Windows.Forms.TabPage
-        Me.Startup_with_Windows_Click = New System.Windows.Forms.CheckBox
+        Me.Startup_with_Windows_Chk = New System.Windows.Forms.CheckBox
         Me.Label9 = New System.Windows.Forms.LinkLabel
         Me.Label10 = New System.Windows.Forms.LinkLabel
         Me.Label11 = New System.Windows.Forms.LinkLabel
@@ -423,18 +423,18 @@ Partial Class Form1
         '
         Me.TabPage4.Name = "TabPage4"
         Me.TabPage4.Text = "Options"
-        Me.TabPage4.Controls.Add(Me.Startup_with_Windows_Click)
+        Me.TabPage4.Controls.Add(Me.Startup_with_Windows_Chk)
         Me.TabPage4.Controls.Add(Me.Label9)
         Me.TabPage4.Controls.Add(Me.Label10)
         Me.TabPage4.Controls.Add(Me.Label11)
         Me.TabPage4.Controls.Add(Me.Label12)
         '
-        'Startup_with_Windows_Click
+        'Startup_with_Windows_Chk
         '
-        Me.Startup_with_Windows_Click.AutoSize = True
-        Me.Startup_with_Windows_Click.Location = New System.Drawing.Point(10, 10)
-        Me.Startup_with_Windows_Click.Name = "Startup_with_Windows_Click"
-        Me.Startup_with_Windows_Click.Text = "Start with Windows"
+        Me.Startup_with_Windows_Chk.AutoSize = True
+        Me.Startup_with_Windows_Chk.Location = New System.Drawing.Point(10, 10)
+        Me.Startup_with_Windows_Chk.Name = "Startup_with_Windows_Chk"
+        Me.Startup_with_Windows_Chk.Text = "Start with Windows"
         '
         'Label9
         '
@@ -581,7 +581,7 @@ Partial Class Form1
     Friend WithEvents Label84 As System.Windows.Forms.Label
     Friend WithEvents Label87 As System.Windows.Forms.Label
     Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
-    Friend WithEvents Startup_with_Windows_Click As System.Windows.Forms.CheckBox
+    Friend WithEvents Startup_with_Windows_Chk As System.Windows.Forms.CheckBox
     Friend WithEvents Label9 As System.Windows.Forms.LinkLabel
     Friend WithEvents Label10 As System.Windows.Forms.LinkLabel
     Friend WithEvents Label11 As System.Windows.Forms.LinkLabel

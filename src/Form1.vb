@@ -27,7 +27,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub Startup_with_Windows_Click_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles Startup_with_Windows_Click.CheckedChanged
+    Private Sub Startup_with_Windows_Chk_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles Startup_with_Windows_Chk.CheckedChanged
         StartupYes_No()
     End Sub
 
@@ -38,7 +38,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub StartupYes_No()
         Dim objBox As Object, strStPath As String, objShortCut As Object
-        If Startup_with_Windows_Click.Checked = True Then
+        If Startup_with_Windows_Chk.Checked = True Then
             StartWithWindowsToolStripMenuItem.CheckState = CheckState.Checked
             objBox = CreateObject("WScript.Shell")
             strStPath = objBox.SpecialFolders("Startup")
@@ -297,10 +297,10 @@ Partial Public Class Form1
         shortcut = "MPS.lnk"
         startuppath = ObjBox.SpecialFolders("Startup")
         If Dir(startuppath & "\" & shortcut) <> "" Then
-            Startup_with_Windows_Click.Checked = True
+            Startup_with_Windows_Chk.Checked = True
             StartWithWindowsToolStripMenuItem.Checked = True
         Else
-            Startup_with_Windows_Click.Checked = False
+            Startup_with_Windows_Chk.Checked = False
             StartWithWindowsToolStripMenuItem.Checked = False
         End If
         ObjBox = Nothing
@@ -524,14 +524,14 @@ Partial Public Class Form1
     End Sub
 
     Private Sub StartWithWindowsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles StartWithWindowsToolStripMenuItem.Click
-        ' The menu item mirrors Startup_with_Windows_Click, whose CheckedChanged handler writes or
+        ' The menu item mirrors Startup_with_Windows_Chk, whose CheckedChanged handler writes or
         ' removes the shortcut.
         If StartWithWindowsToolStripMenuItem.Checked = False Then
-            Startup_with_Windows_Click.Checked = True
+            Startup_with_Windows_Chk.Checked = True
             StartWithWindowsToolStripMenuItem.Checked = True
         Else
             StartWithWindowsToolStripMenuItem.Checked = True
-            Startup_with_Windows_Click.Checked = False
+            Startup_with_Windows_Chk.Checked = False
             StartWithWindowsToolStripMenuItem.Checked = False
         End If
     End Sub

@@ -278,11 +278,11 @@ Public Class TrayTests
     <Fact>
     Sub StartWithWindowsWritesTheShortcutThatTheNextStartFinds()
         Run(Sub()
-                Form1.Startup_with_Windows_Click.Checked = True
+                Form1.Startup_with_Windows_Chk.Checked = True
                 Assert.True(File.Exists(Shortcut))
                 Reload()
-                Assert.True(Form1.Startup_with_Windows_Click.Checked And Form1.StartWithWindowsToolStripMenuItem.Checked)
-                Form1.Startup_with_Windows_Click.Checked = False
+                Assert.True(Form1.Startup_with_Windows_Chk.Checked And Form1.StartWithWindowsToolStripMenuItem.Checked)
+                Form1.Startup_with_Windows_Chk.Checked = False
                 Assert.False(File.Exists(Shortcut))
             End Sub)
     End Sub
@@ -295,9 +295,9 @@ Public Class TrayTests
                 Click(Form1.TurnOfWithScreenSaverToolStripMenuItem)
                 Assert.False(Form1.Screen_Saver_Chk.Checked Or Form1.TurnOfWithScreenSaverToolStripMenuItem.Checked)
                 Click(Form1.StartWithWindowsToolStripMenuItem)
-                Assert.True(Form1.Startup_with_Windows_Click.Checked And File.Exists(Shortcut))
+                Assert.True(Form1.Startup_with_Windows_Chk.Checked And File.Exists(Shortcut))
                 Click(Form1.StartWithWindowsToolStripMenuItem)
-                Assert.False(Form1.Startup_with_Windows_Click.Checked Or Form1.StartWithWindowsToolStripMenuItem.Checked)
+                Assert.False(Form1.Startup_with_Windows_Chk.Checked Or Form1.StartWithWindowsToolStripMenuItem.Checked)
             End Sub)
     End Sub
 End Class
