@@ -13,15 +13,12 @@ Partial Public Class Form1
     Private Declare Function LockWorkStation Lib "user32" () As Boolean
     Public Declare Function SetFileAttributes Lib "kernel32" Alias "SetFileAttributesA" (ByVal lpFileName As String, ByVal dwFileAttributes As Integer) As Integer
     ''' <summary>
-    ''' Looks for a top-level window with class "ThunderRT6FormDC" and the given title. lSecH and
-    ''' lSecL are never assigned, so the search starts at the desktop with no child to skip. Show
-    ''' command 1 restores the window if one is found.
+    ''' Looks for a top-level window with class "ThunderRT6FormDC" and the given title, starting at
+    ''' the desktop with no child to skip. Show command 1 restores the window if one is found.
     ''' </summary>
     Public Sub CheckIfAppIsAlreadyRunning(ByVal sInput As String)
         Dim lHwd As Long
-        Dim lSecH As Long
-        Dim lSecL As Long
-        lHwd = FindWindowEx(lSecH, lSecL, "ThunderRT6FormDC", sInput)
+        lHwd = FindWindowEx(0, 0, "ThunderRT6FormDC", sInput)
         If lHwd > 0 Then
             ShowWindow(lHwd, 1)
         End If
